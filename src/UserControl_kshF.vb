@@ -1,0 +1,75 @@
+Imports System
+Imports DevExpress.Utils
+Imports DevExpress.XtraBars
+Imports DevExpress.XtraEditors
+Imports System.Data
+Imports System.Data.DataTable
+Imports System.Data.SqlClient
+Imports System.Data.OleDb
+Imports System.Object
+Imports Microsoft.Reporting.WinForms
+Public Class UserControl_kshF
+    Sub MyPrintReport(strSql As String, Name_Report As String) ' طباعة
+        ' Cleared first so rows from an earlier report do not carry into this one.
+        Rep_Dataset.Rows.Clear()
+        Try
+            F_Print.Close()
+
+            Dim SqlCmmad As New OleDb.OleDbDataAdapter(strSql, connString)
+            SqlCmmad.Fill(Rep_Dataset)
+            Report_V = Nothing
+            ' Set before Show so the new report name is in place when the form opens.
+            Report_V = Name_Report
+            F_Print.Show()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub ' طباعة
+    Sub Lod_shoab()
+        Try
+            Dim sad_ As New DataTable
+            ' OLE DB binds "?" placeholders by position, so the "@SAF" name is ignored. If no
+            ' grade is selected, SelectedValue.ToString throws, and the empty Catch leaves the
+            ' section list unchanged.
+            Dim dag As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_FSL FROM st_student WHERE (((st_student.stud_SAF)=?) AND ((hom_id)=" & hom_id & "));", connString)
+            dag.SelectCommand.Parameters.AddWithValue("@SAF", ListBox1.SelectedValue.ToString)
+            dag.Fill(sad_)
+            dag.Dispose()
+            ListBox2.DataSource = sad_
+            ListBox2.DisplayMember = "stud_FSL"
+            ListBox2.ValueMember = "stud_FSL"
+        Catch ex As Exception
+        End Try
+    End Sub
+    Sub Lod_SAF()
+        Try
+            Dim sad_ As New DataTable
+            Dim dag As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id = " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
+            dag.Fill(sad_)
+            dag.Dispose()
+            ListBox1.DataSource = sad_
+            ListBox1.DisplayMember = "stud_SAF"
+            ListBox1.ValueMember = "stud_SAF"
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub UserControl_kshF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Lod_SAF()
+    End Sub
+
+    ''' <summary>
+    ''' Setting ListBox1.DataSource in Lod_SAF also raises this event, so the sections of the first
+    ''' grade load without a click.
+    ''' </summary>
+    Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
+        Lod_shoab()
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        ' Quotes are doubled so a name with an apostrophe stays inside its literal.
+        Dim ND As String = "SELECT * FROM st_student WHERE stud_SAF='" & ListBox1.Text.Replace("'", "''") & "' AND stud_FSL='" & ListBox2.Text.Replace("'", "''") & "' AND hom_id = " & hom_id & "  ORDER BY st_student.Stud_name;"
+
+        MyPrintReport(ND, "Rep_Kchf_DrgaT.rdlc")
+    End Sub
+End Class
