@@ -96,41 +96,6 @@ Public Class UserControl_Twzia_Eb
                            & " WHERE st_student.hom_id= " & hom_id & " ORDER BY st_student.ID_student;")
     End Sub
     ''' <summary>
-    ''' bagy_add is the remaining count shown beside the grade. Assignment is refused when more
-    ''' students are asked for than remain.
-    ''' </summary>
-    Sub Twzia(SaFV As String, Add As Integer, AlLgnah As String, bagy_add As Integer)
-        If bagy_add < Add Then
-            MsgBox("فضلا العدد المتبقي بالصف " & SaFV & " أصغر من العدد المراد توزيعة", , "تنبية هام جدا ")
-            Exit Sub
-        End If
-        Dim dt As New DataTable
-
-        Dim da As New OleDbDataAdapter("SELECT st_student.ID_student, st_student.stud_SAF FROM st_student " _
-                                       & "WHERE (((st_student.stud_SAF)=?) AND ((st_student.TmTwzia)=False) AND (( hom_id)= " &
-                                          hom_id & ")) ORDER BY st_student.stud_Number;", connString)
-        da.SelectCommand.Parameters.AddWithValue("@SaF", SaFV)
-        da.Fill(dt)
-        da.Dispose()
-        If dt.Rows.Count = 0 Then Exit Sub
-        Dim str As String
-        Dim Cmd As OleDbCommand
-        If conn.State = ConnectionState.Closed Then conn.Open()
-        ' The first Add rows by stud_Number are taken. For example, Add = 3 assigns rows 0, 1 and
-        ' 2, the three lowest numbers still unassigned. Add = 0 assigns nobody.
-        For i As Integer = 0 To Add - 1
-            str = "UPDATE st_student SET st_student.stud_Lgnah = ?,TmTwzia = True " _
-                           & "WHERE ID_student=? AND hom_id = " & hom_id & " ;"
-            Cmd = New OleDbCommand(str, conn)
-            ' OleDb parameters are matched by position, not by name, so they must be added in the
-            ' order of the ? marks.
-            Cmd.Parameters.AddWithValue("@Lgnah", AlLgnah)
-            Cmd.Parameters.AddWithValue("@ID", dt.Rows(i)(0).ToString)
-            Cmd.ExecuteNonQuery()
-        Next
-        conn.Close()
-    End Sub
-    ''' <summary>
     ''' The inner join lists only committees that have at least one student. Cells are filled as
     ''' committee number, committee name, then student count.
     ''' </summary>
@@ -252,22 +217,22 @@ Public Class UserControl_Twzia_Eb
         If TextBox5.Text <> "" Then val4 = TextBox5.Text
 
         If TextBox2.Text <> "" Then
-            Twzia(ComboBox2.SelectedValue.ToString, val1, ListBox1.SelectedValue.ToString, TextBox1.Text)
+            Twzia_fornumber(ComboBox2.SelectedValue.ToString, val1, ListBox1.SelectedValue.ToString, TextBox1.Text)
 
         End If
 
         If TextBox3.Text <> "" Then
-            Twzia(ComboBox3.SelectedValue.ToString, val2, ListBox1.SelectedValue.ToString, TextBox33.Text)
+            Twzia_fornumber(ComboBox3.SelectedValue.ToString, val2, ListBox1.SelectedValue.ToString, TextBox33.Text)
 
         End If
 
         If TextBox44.Text <> "" Then
-            Twzia(ComboBox4.SelectedValue.ToString, val3, ListBox1.SelectedValue.ToString, TextBox4.Text)
+            Twzia_fornumber(ComboBox4.SelectedValue.ToString, val3, ListBox1.SelectedValue.ToString, TextBox4.Text)
 
         End If
 
         If TextBox5.Text <> "" Then
-            Twzia(ComboBox5.SelectedValue.ToString, val4, ListBox1.SelectedValue.ToString, TextBox6.Text)
+            Twzia_fornumber(ComboBox5.SelectedValue.ToString, val4, ListBox1.SelectedValue.ToString, TextBox6.Text)
 
         End If
 

@@ -170,7 +170,7 @@ Public Class UserControl_Twzia_th
         CountAll() 'عدد الطلاب المتبقي
         ' Default grade picks. With grades A, B and C, ComboBox2 stays on A, ComboBox3 goes to B
         ' and ComboBox4 to C. With two grades, ComboBox4 falls back to index 0.
-        If ComboBox3.Items.Count = 2 Then ComboBox3.SelectedIndex = 1
+        If ComboBox3.Items.Count >= 2 Then ComboBox3.SelectedIndex = 1
         If ComboBox4.Items.Count = 3 Then ComboBox4.SelectedIndex = 2 Else ComboBox4.SelectedIndex = 0
         TextBox2.Text = "0"
         TextBox3.Text = "0"
