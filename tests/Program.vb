@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Test helpers: the database beside the program made from its schema, the program's main window,
-''' its screens, and the answers to the MsgBox windows that a click opens.
+''' its screens, the MsgBox windows that a click opens, and the previews.
 ''' </summary>
 Module Program
     ' Three grades of school 1 (علي is excluded), three open committees, and school 2's student
@@ -65,16 +65,15 @@ Module Program
     End Function
 
     ''' <summary>
-    ''' Clicks the button, answering each MsgBox that opens with the answer; returns the boxes'
-    ''' titles.
+    ''' Clicks the button, answering Yes to each MsgBox that opens; returns the boxes' titles.
     ''' </summary>
-    Function Click(ByVal button As Button, Optional ByVal answer As DialogResult = DialogResult.Yes) As List(Of String)
+    Function Click(ByVal button As Button) As List(Of String)
         Dim Titles As New List(Of String)
         Dim Closer As New Timer With {.Interval = 50}
         AddHandler Closer.Tick, Sub()
                                     For Each Box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
                                         Titles.Add(Box.Text)
-                                        Box.DialogResult = answer
+                                        Box.DialogResult = DialogResult.Yes
                                     Next
                                 End Sub
         Closer.Start()
