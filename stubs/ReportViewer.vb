@@ -15,7 +15,6 @@ Namespace Global.Microsoft.Reporting.WinForms
         End Sub
 
         Public Sub RefreshReport()
-            Grid.DataSource = Nothing
             Try
                 Xml.Linq.XDocument.Load(LocalReport.ReportPath)
             Catch ex As Exception
