@@ -35,7 +35,6 @@ Namespace Global.Microsoft.Reporting.WinForms
         Friend ReadOnly Parameters As New List(Of ReportParameter)
 
         Public Sub SetParameters(ByVal parameter As ReportParameter)
-            Parameters.RemoveAll(Function(p) p.Name = parameter.Name)
             Parameters.Add(parameter)
         End Sub
     End Class
