@@ -13,11 +13,14 @@ Module Mod_Public
     Public Name_Ljnah_v As String
 
     ''' <summary>
-    ''' The number of rows that the query returns.
+    ''' The number of rows that the query returns; Values fill its "?" marks in order.
     ''' </summary>
-    Function CoutTable(ByVal strSql As String) As Integer
+    Function CoutTable(ByVal strSql As String, ByVal ParamArray Values() As Object) As Integer
         Dim dt As New DataTable
         Dim da As New OleDbDataAdapter(strSql, connString)
+        For Each Value As Object In Values
+            da.SelectCommand.Parameters.AddWithValue("?", Value)
+        Next
         da.Fill(dt)
         da.Dispose()
         Return dt.Rows.Count
@@ -50,9 +53,10 @@ Module Mod_Public
         Dim str As String
         Dim Cmd As OleDbCommand
         If conn.State = ConnectionState.Closed Then conn.Open()
-        ' The first Add rows by stud_Number are taken. For example, Add = 3 assigns rows 0, 1 and
-        ' 2, the three lowest numbers still unassigned. Add = 0 assigns nobody.
-        For i As Integer = 0 To Add - 1
+        ' The first Add rows by stud_Number are taken, at most the rows there are. For example,
+        ' Add = 3 assigns rows 0, 1 and 2, the three lowest numbers still unassigned. Add = 0
+        ' assigns nobody.
+        For i As Integer = 0 To Math.Min(Add, dt.Rows.Count) - 1
             str = "UPDATE st_student SET st_student.stud_Lgnah = ?,TmTwzia = True " _
                            & "WHERE ID_student=? AND hom_id = " & hom_id & " ;"
             Cmd = New OleDbCommand(str, conn)

@@ -38,7 +38,7 @@ Public Class UserControl_TSHiH
             ComboBox2.DisplayMember = "asm_r"
             ComboBox2.ValueMember = "name_Repo"
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Sub Lod_stduent()
@@ -85,9 +85,9 @@ Public Class UserControl_TSHiH
                 da = New Data.OleDb.OleDbDataAdapter("SELECT DISTINCT st_student_mgrrat.stud_SAF FROM st_student_mgrrat ORDER BY st_student_mgrrat.stud_SAF;", connString)
                 da.Fill(dt)
                 da.Dispose()
-                Comb_Saf.DataSource = dt
                 Comb_Saf.DisplayMember = "stud_SAF"
                 Comb_Saf.ValueMember = "stud_SAF"
+                Comb_Saf.DataSource = dt
             Else
                 Dim da As Data.OleDb.OleDbDataAdapter
                 Dim dt As New DataTable
@@ -114,9 +114,9 @@ Public Class UserControl_TSHiH
             Comb_Lajnh.DisplayMember = "name_Lgnah"
             Comb_Lajnh.ValueMember = "num"
 
-            ' Both combos are bound to the same DataTable. Under one BindingContext they share one
-            ' position, so picking a committee in one also moves the other.
-            Comb_Lajnh_stud.DataSource = dt
+            ' Each combo gets its own copy of the table. Under one BindingContext one table would
+            ' share one position, so picking a committee in one would also move the other.
+            Comb_Lajnh_stud.DataSource = dt.Copy()
             Comb_Lajnh_stud.DisplayMember = "name_Lgnah"
             Comb_Lajnh_stud.ValueMember = "num"
 
@@ -155,15 +155,15 @@ Public Class UserControl_TSHiH
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If ComboBox2.SelectedValue Is Nothing Then Exit Sub
         ' hom_id is concatenated into the SQL text rather than passed as a "?", so this preview
         ' sends no parameters.
         Dim strsql = "SELECT  TOP 10 * FROM st_student WHERE hom_id = " & hom_id & " ORDER BY st_student.stud_SAF, st_student.stud_FSL, st_student.stud_Number;"
-        ' If no template is selected, SelectedValue is Nothing and ToString throws here, outside
-        ' any Try.
         MyPrintReport(strsql, ComboBox2.SelectedValue.ToString)
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        If ComboBox2.SelectedValue Is Nothing Then Exit Sub
         ' Takes the committee's display text, not its num.
         Name_Ljnah_v = Comb_Lajnh.Text
         ' The only "?" is stud_Lgnah. hom_id is part of the text, so exactly one value is passed.
@@ -172,11 +172,13 @@ Public Class UserControl_TSHiH
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        If ComboBox2.SelectedValue Is Nothing Then Exit Sub
         Dim strsql = "SELECT * FROM st_student WHERE (((st_student.stud_SAF)=?)  AND ((hom_id) = " & hom_id & ")) ORDER BY st_student.stud_SAF, st_student.stud_FSL, st_student.stud_Number;"
         MyPrintReport(strsql, ComboBox2.SelectedValue.ToString, Comb_Saf.SelectedValue)
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        If ComboBox2.SelectedValue Is Nothing Then Exit Sub
         Dim strsql = "SELECT * FROM st_student WHERE (((st_student.ID_student)=?) AND ((hom_id)= " & hom_id & "));"
         MyPrintReport(strsql, ComboBox2.SelectedValue.ToString, Comb_Student.SelectedValue)
     End Sub

@@ -120,6 +120,7 @@ Public Class UserControl_Twzia_Eb
             Next
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -135,7 +136,7 @@ Public Class UserControl_Twzia_Eb
             ListBox1.DisplayMember = "name_Lgnah"
             ListBox1.ValueMember = "num"
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -184,7 +185,7 @@ Public Class UserControl_Twzia_Eb
             ComboBox5.DisplayMember = "stud_SAF"
             ComboBox5.ValueMember = "stud_SAF"
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -207,6 +208,11 @@ Public Class UserControl_Twzia_Eb
     ''' to Integer.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If ListBox1.SelectedValue Is Nothing Then
+            MsgBox("عفوا لايوجد لجان  ",, "تنبة ")
+            Exit Sub
+        End If
+        If ComboBox2.SelectedValue Is Nothing Then Exit Sub
         Dim val1 As Integer
         If TextBox2.Text <> "" Then val1 = TextBox2.Text
         Dim val2 As Integer
@@ -248,13 +254,15 @@ Public Class UserControl_Twzia_Eb
         ' This must run before Lod_LigaN, because rebinding ListBox1 replaces its SelectedValue.
         ' Once the committee is marked 'Yes', it drops out of the list of committees still open
         ' for assignment.
-        If conn.State = ConnectionState.Closed Then conn.Open()
-        Dim str As String = "UPDATE Tab_ts_ligan SET Tmtwzia ='Yes' WHERE num=?" _
-                                 & " AND hom_id= " & hom_id & ";"
-        Dim Cmd As OleDbCommand = New OleDbCommand(str, conn)
-        Cmd.Parameters.AddWithValue("@Num", ListBox1.SelectedValue)
-        Cmd.ExecuteNonQuery()
-        conn.Close()
+        If CoutTable("SELECT st_student.ID_student FROM st_student WHERE st_student.stud_Lgnah=? AND st_student.hom_id=?;", ListBox1.SelectedValue, hom_id) > 0 Then
+            If conn.State = ConnectionState.Closed Then conn.Open()
+            Dim str As String = "UPDATE Tab_ts_ligan SET Tmtwzia ='Yes' WHERE num=?" _
+                                     & " AND hom_id= " & hom_id & ";"
+            Dim Cmd As OleDbCommand = New OleDbCommand(str, conn)
+            Cmd.Parameters.AddWithValue("@Num", ListBox1.SelectedValue)
+            Cmd.ExecuteNonQuery()
+            conn.Close()
+        End If
         Lod_LigaN()
     End Sub
 
@@ -269,6 +277,7 @@ Public Class UserControl_Twzia_Eb
                 Lod_LigaN()
             Else
                 MsgBox("عفوا لايوجد لجان  ",, "تنبة ")
+                Lod_LigaN()
             End If
 
         Else
@@ -281,7 +290,7 @@ Public Class UserControl_Twzia_Eb
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If MsgBox("عفوا هل تريد حذف  اللجنة المسجله  لا يمكن التراجع ",
                   MsgBoxStyle.YesNo, "تنبية مهم جدا  ") = MsgBoxResult.Yes Then
-            If DataGridView1.RowCount <> 0 Then
+            If DataGridView1.SelectedRows.Count <> 0 Then
                 CanclOne_LgAn()
                 Lod_LigaN_Add()
                 CountAll()
@@ -299,6 +308,7 @@ Public Class UserControl_Twzia_Eb
     ''' The committee number from cell 0 is placed into the SQL unquoted, as a number.
     ''' </summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        If DataGridView1.SelectedRows.Count = 0 Then Exit Sub
         Dim strSql As String = "SELECT * FROM st_student WHERE stud_Lgnah=" &
             DataGridView1.Rows.Item(DataGridView1.SelectedRows(0).Index).Cells(0).Value &
             " AND hom_id= " & hom_id & " ORDER BY st_student.stud_Number;"

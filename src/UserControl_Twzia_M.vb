@@ -98,8 +98,8 @@ Public Class UserControl_Twzia_M
             Dim Adp_r As New OleDbDataAdapter("SELECT st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah, Count(st_student.ID_student) AS CountمنID_student FROM Tab_ts_ligan INNER JOIN st_student ON Tab_ts_ligan.num = st_student.stud_Lgnah  WHERE st_student.hom_id = " & hom_id & "  GROUP BY st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah;", connString)
             Adp_r.Fill(Dt_r)
             Adp_r.Dispose()
-            ' The grid is emptied before refilling. If the query fails, the error is swallowed and
-            ' the grid stays empty.
+            ' The grid is emptied before refilling. If the query fails, its message is shown and
+            ' the grid keeps its rows.
             DataGridView1.Rows.Clear()
             For r As Integer = 0 To Dt_r.Rows.Count - 1 Step +1
                 DataGridView1.Rows.Add()
@@ -108,7 +108,7 @@ Public Class UserControl_Twzia_M
                 DataGridView1.Item(2, r).Value = Dt_r.Rows(r).Item(2)
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Sub Lod_LigaN()
@@ -123,7 +123,7 @@ Public Class UserControl_Twzia_M
             ListBox1.DisplayMember = "name_Lgnah"
             ListBox1.ValueMember = "num"
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Sub Lod_SFoF()
@@ -156,7 +156,7 @@ Public Class UserControl_Twzia_M
             ComboBox4.DisplayMember = "stud_SAF"
             ComboBox4.ValueMember = "stud_SAF"
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -174,6 +174,11 @@ Public Class UserControl_Twzia_M
     ''' exception before anything is written.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If ListBox1.SelectedValue Is Nothing Then
+            MsgBox("عفوا لايوجد لجان  ", MsgBoxStyle.OkOnly, "تنبة ")
+            Exit Sub
+        End If
+        If ComboBox2.SelectedValue Is Nothing Then Exit Sub
         Dim Count1 As Integer
         If Not TextBox2.Text = "" Then
             Count1 = TextBox2.Text
@@ -198,15 +203,17 @@ Public Class UserControl_Twzia_M
         If Not TextBox44.Text = "" Then
             Twzia_fornumber(ComboBox4.SelectedValue.ToString, Count4, ListBox1.SelectedValue.ToString, TextBox4.Text)
         End If
-        If conn.State = ConnectionState.Closed Then
-            conn.Open()
+        ' The committee is marked 'Yes' only when it now holds students.
+        If CoutTable("SELECT st_student.ID_student FROM st_student WHERE st_student.stud_Lgnah=? AND st_student.hom_id=?;", ListBox1.SelectedValue, hom_id) > 0 Then
+            If conn.State = ConnectionState.Closed Then
+                conn.Open()
+            End If
+            Dim Cmd_2 As New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='Yes' WHERE num=?  AND hom_id= ? ;", conn)
+            Cmd_2.Parameters.AddWithValue("@num", ListBox1.SelectedValue)
+            Cmd_2.Parameters.AddWithValue("@hom_id", hom_id)
+            Cmd_2.ExecuteNonQuery()
+            conn.Close()
         End If
-        ' The committee is marked 'Yes' even when all three count boxes were empty.
-        Dim Cmd_2 As New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='Yes' WHERE num=?  AND hom_id= ? ;", conn)
-        Cmd_2.Parameters.AddWithValue("@num", ListBox1.SelectedValue)
-        Cmd_2.Parameters.AddWithValue("@hom_id", hom_id)
-        Cmd_2.ExecuteNonQuery()
-        conn.Close()
         CountAll()
         Lod_LigaN_Add()
         Lod_LigaN()
@@ -220,9 +227,10 @@ Public Class UserControl_Twzia_M
         If MsgBox("عفوا هل تريد حذف جميع اللجان المسجله  لا يمكن التراجع ", MsgBoxStyle.YesNo, "تنبية مهم جدا  ") = MsgBoxResult.Yes Then
             CanclALL_LgAn()
             ' The row count is read after cancelling but before reloading. If the grid was already
-            ' empty, the lists are not refreshed.
+            ' empty, only the open committees are reloaded.
             If DataGridView1.RowCount = 0 Then
                 MsgBox("عفوا لايوجد لجان  ", MsgBoxStyle.OkOnly, "تنبة ")
+                Lod_LigaN()
             Else
                 Lod_LigaN_Add()
                 CountAll()
@@ -232,7 +240,7 @@ Public Class UserControl_Twzia_M
     End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If MsgBox("عفوا هل تريد حذف  اللجنة المسجله  لا يمكن التراجع ", MsgBoxStyle.YesNo, "تنبية مهم جدا  ") = MsgBoxResult.Yes Then
-            If DataGridView1.RowCount = 0 Then
+            If DataGridView1.SelectedRows.Count = 0 Then
                 MsgBox("عفوا لايوجد لجان  ", MsgBoxStyle.OkOnly, "تنبة ")
             Else
                 CanclOne_LgAn()
@@ -245,6 +253,7 @@ Public Class UserControl_Twzia_M
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         ' The committee num from the hidden column is concatenated unquoted, and a row must be
         ' selected.
+        If DataGridView1.SelectedRows.Count = 0 Then Exit Sub
         Dim string_sql As String = "SELECT * FROM st_student WHERE stud_Lgnah=" & DataGridView1.Item(0, DataGridView1.SelectedRows.Item(0).Index).Value & " AND hom_id= " & hom_id & " ORDER BY st_student.stud_Number;"
         Name_Ljnah_v = DataGridView1.Item(1, DataGridView1.SelectedRows.Item(0).Index).Value
         MyPrintReport(string_sql, "Rep_Control_Kchf_Lgan.rdlc")

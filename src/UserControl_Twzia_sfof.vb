@@ -34,7 +34,7 @@ Public Class UserControl_Twzia_sfof
         conn.Close()
     End Sub
     ''' <summary>
-    ''' Any error is ignored, so the grid may keep its old rows or be only partly filled.
+    ''' An error is shown, and the grid may keep its old rows or be only partly filled.
     ''' </summary>
     Sub Lod_LigaN_Add()
         Try
@@ -57,6 +57,7 @@ Public Class UserControl_Twzia_sfof
             Next
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -74,7 +75,7 @@ Public Class UserControl_Twzia_sfof
             Me.Comb_SAF.DisplayMember = "stud_SAF"
             Me.Comb_SAF.ValueMember = "stud_SAF"
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -96,7 +97,7 @@ Public Class UserControl_Twzia_sfof
         result = MsgBox("عفوا هل تريد حذف  اللجنة المسجله " & " لا يمكن التراجع ", MsgBoxStyle.YesNo, "تنبية مهم جدا  ")
         If (result = MsgBoxResult.Yes) Then
 
-            If Not (Me.DataGridView1.RowCount = 0) Then
+            If Not (Me.DataGridView1.SelectedRows.Count = 0) Then
                 If conn.State = ConnectionState.Closed Then conn.Open()
 
                 Dim SqlText0 As String = "UPDATE st_student SET st_student.stud_Lgnah =null,TmTwzia = False WHERE (((st_student.stud_Lgnah)= ? ) AND ((hom_id)= ? ));"

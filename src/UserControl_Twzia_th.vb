@@ -97,8 +97,7 @@ Public Class UserControl_Twzia_th
             Next
 
         Catch ex As Exception
-
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -117,7 +116,7 @@ Public Class UserControl_Twzia_th
             ListBox1.ValueMember = "num"
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
   
@@ -159,6 +158,7 @@ Public Class UserControl_Twzia_th
             ComboBox4.ValueMember = "stud_SAF"
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -169,9 +169,10 @@ Public Class UserControl_Twzia_th
         Lod_LigaN_Add() 'تحميل اللجان التي تم توزيعها لها
         CountAll() 'عدد الطلاب المتبقي
         ' Default grade picks. With grades A, B and C, ComboBox2 stays on A, ComboBox3 goes to B
-        ' and ComboBox4 to C. With two grades, ComboBox4 falls back to index 0.
+        ' and ComboBox4 to C. With two grades, ComboBox4 falls back to index 0; with none, it
+        ' stays empty.
         If ComboBox3.Items.Count >= 2 Then ComboBox3.SelectedIndex = 1
-        If ComboBox4.Items.Count = 3 Then ComboBox4.SelectedIndex = 2 Else ComboBox4.SelectedIndex = 0
+        If ComboBox4.Items.Count = 3 Then ComboBox4.SelectedIndex = 2 Else If ComboBox4.Items.Count > 0 Then ComboBox4.SelectedIndex = 0
         TextBox2.Text = "0"
         TextBox3.Text = "0"
         TextBox44.Text = "0"
@@ -179,6 +180,11 @@ Public Class UserControl_Twzia_th
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If ListBox1.SelectedValue Is Nothing Then
+            MsgBox("عفوا لايوجد لجان  ", MsgBoxStyle.OkOnly, "تنبة ")
+            Exit Sub
+        End If
+        If ComboBox2.SelectedValue Is Nothing Then Exit Sub
         Dim st1 As Integer
         If TextBox2.Text <> "" Then st1 = CInt(TextBox2.Text)
         Dim st2 As Integer
@@ -191,14 +197,16 @@ Public Class UserControl_Twzia_th
         If TextBox2.Text <> "" Then Twzia_fornumber(ComboBox2.SelectedValue.ToString, st1, ListBox1.SelectedValue.ToString, CInt(TextBox1.Text))
         If TextBox3.Text <> "" Then Twzia_fornumber(ComboBox3.SelectedValue.ToString, st2, ListBox1.SelectedValue.ToString, CInt(TextBox33.Text))
         If TextBox44.Text <> "" Then Twzia_fornumber(ComboBox4.SelectedValue.ToString, st3, ListBox1.SelectedValue.ToString, CInt(TextBox4.Text))
-        If conn.State = 0 Then conn.Open()
-        ' Marking the committee 'Yes' removes it from ListBox1 on the next Lod_LigaN, which lists
-        ' only 'No' committees.
-        Dim Coman1 As OleDbCommand = New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='Yes' WHERE num=? AND hom_id= ? ;", conn)
-        Coman1.Parameters.AddWithValue("@num", ListBox1.SelectedValue)
-        Coman1.Parameters.AddWithValue("@hom_id", hom_id)
-        Coman1.ExecuteNonQuery()
-        conn.Close()
+        If CoutTable("SELECT st_student.ID_student FROM st_student WHERE st_student.stud_Lgnah=? AND st_student.hom_id=?;", ListBox1.SelectedValue, hom_id) > 0 Then
+            If conn.State = 0 Then conn.Open()
+            ' Marking the committee 'Yes' removes it from ListBox1 on the next Lod_LigaN, which lists
+            ' only 'No' committees.
+            Dim Coman1 As OleDbCommand = New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='Yes' WHERE num=? AND hom_id= ? ;", conn)
+            Coman1.Parameters.AddWithValue("@num", ListBox1.SelectedValue)
+            Coman1.Parameters.AddWithValue("@hom_id", hom_id)
+            Coman1.ExecuteNonQuery()
+            conn.Close()
+        End If
         ' Refresh counts, assigned committees and open committees after the writes so all three
         ' views agree.
         CountAll()
@@ -220,6 +228,7 @@ Public Class UserControl_Twzia_th
                 Lod_LigaN()
             Else
                 MsgBox("عفوا لايوجد لجان  ", MsgBoxStyle.OkOnly, "تنبة ")
+                Lod_LigaN()
             End If
         End If
     End Sub
@@ -227,7 +236,7 @@ Public Class UserControl_Twzia_th
    
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         If MsgBox("عفوا هل تريد حذف  اللجنة المسجله  لا يمكن التراجع ", MsgBoxStyle.YesNo, "تنبية مهم جدا  ") = MsgBoxResult.Yes Then
-            If DataGridView1.RowCount <> 0 Then
+            If DataGridView1.SelectedRows.Count <> 0 Then
                 CanclOne_LgAn()
                 Lod_LigaN_Add() 'تحميل اللجان التي تم توزيعها لها
                 CountAll()
@@ -239,6 +248,7 @@ Public Class UserControl_Twzia_th
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        If DataGridView1.SelectedRows.Count = 0 Then Exit Sub
         Dim Strsql As String
         Strsql = "SELECT * FROM st_student WHERE stud_Lgnah=" & DataGridView1(0, DataGridView1.SelectedRows(0).Index).Value & " AND hom_id= " & hom_id & " ORDER BY st_student.stud_Number;"
         ' Column 1 holds the committee name for the selected row.

@@ -47,10 +47,11 @@ Public Class UserControl_kshF
             Dim dag As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id = " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
             dag.Fill(sad_)
             dag.Dispose()
-            ListBox1.DataSource = sad_
             ListBox1.DisplayMember = "stud_SAF"
             ListBox1.ValueMember = "stud_SAF"
+            ListBox1.DataSource = sad_
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

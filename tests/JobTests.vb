@@ -30,6 +30,10 @@ Public Class JobTests
         Dim Eb = Screen(Of UserControl_Twzia_Eb)(Start(Students))
         ' The excluded student is not counted as remaining; the school totals count everyone.
         Assert.Equal({"3", "12", "0", "12"}, {Eb.TextBox1.Text, Eb.TextAll_School_stud.Text, Eb.TextAll_TMTwzia.Text, Eb.TextAll_No_TMTwzia.Text})
+        ' Counts of 0 put nobody in, and the committee stays open.
+        Eb.ListBox1.SelectedValue = 1L
+        Assert.Empty(Click(Eb.Button1))
+        Assert.Equal({"لجنة 1", "لجنة 2", "لجنة 3"}, Eb.ListBox1.Items.Cast(Of DataRowView).Select(Function(r) r(1)))
         Eb.ComboBox3.SelectedValue = "الثاني"
         Eb.ListBox1.SelectedValue = 2L
         Eb.TextBox2.Text = "2"
@@ -41,11 +45,25 @@ Public Class JobTests
         Assert.Equal({"لجنة 1", "لجنة 3"}, Eb.ListBox1.Items.Cast(Of DataRowView).Select(Function(r) r(1)))
         Assert.Equal({"2 لجنة 2 5"}, Grid(Eb.DataGridView1))
         Assert.Equal({"1", "1", "5", "7"}, {Eb.TextBox1.Text, Eb.TextBox33.Text, Eb.TextAll_TMTwzia.Text, Eb.TextAll_No_TMTwzia.Text})
+        ' One grade in two boxes, together asking for more than its four: the second takes what is left.
+        Eb.ComboBox2.SelectedValue = "الثالث"
+        Eb.ComboBox3.SelectedValue = "الثالث"
+        Eb.ListBox1.SelectedValue = 1L
+        Eb.TextBox2.Text = "3"
+        Eb.TextBox3.Text = "3"
+        Assert.Empty(Click(Eb.Button1))
+        Assert.Equal({"9", "10", "11", "12"}, Rows("SELECT ID_student FROM st_student WHERE stud_Lgnah=1 ORDER BY ID_student").Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        ' No committee left open: assigning says so.
+        Assert.Equal({"تنبة "}, Click(Screen(Of UserControl_Twzia_Eb)(Start(Students & "UPDATE Tab_ts_ligan SET Tmtwzia='Yes';")).Button1))
     End Sub
 
     <Fact>
     Public Sub IntermediateStage_AssignsThroughTwziaFornumberAndRefusesMoreThanRemain()
         Dim M = Screen(Of UserControl_Twzia_M)(Start(Students))
+        ' Empty count boxes put nobody in, and the committee stays open.
+        M.ListBox1.SelectedValue = 1L
+        Assert.Empty(Click(M.Button1))
+        Assert.Equal({"لجنة 1", "لجنة 2", "لجنة 3"}, M.ListBox1.Items.Cast(Of DataRowView).Select(Function(r) r(1)))
         M.ComboBox3.SelectedValue = "الثالث"
         M.ListBox1.SelectedValue = 1L
         M.TextBox2.Text = "1"
@@ -60,6 +78,8 @@ Public Class JobTests
         Assert.Equal({"تنبية هام جدا "}, Click(M.Button1))
         Assert.Equal(5, Rows("SELECT ID_student FROM st_student WHERE TmTwzia AND hom_id=1").Count)
         Assert.Equal({"1 لجنة 1 5"}, Grid(M.DataGridView1))
+        ' No committee left open: assigning says so.
+        Assert.Equal({"تنبة "}, Click(Screen(Of UserControl_Twzia_M)(Start(Students & "UPDATE Tab_ts_ligan SET Tmtwzia='Yes';")).Button1))
     End Sub
 
     <Fact>
@@ -76,6 +96,13 @@ Public Class JobTests
         Assert.Equal({"3 لجنة 3 3"}, Grid(Th.DataGridView1))
         Assert.Equal({"لجنة 1", "لجنة 2"}, Th.ListBox1.Items.Cast(Of DataRowView).Select(Function(r) r(1)))
         Assert.Equal({"3", "2", "3"}, {Th.TextBox1.Text, Th.TextBox33.Text, Th.TextBox4.Text})
+        ' No committee left open: assigning says so.
+        Assert.Equal({"تنبة "}, Click(Screen(Of UserControl_Twzia_th)(Start(Students & "UPDATE Tab_ts_ligan SET Tmtwzia='Yes';")).Button1))
+        ' No students yet: the screen opens with no grades, and assigning puts nobody in.
+        Th = Screen(Of UserControl_Twzia_th)(Start("INSERT INTO Tab_ts_ligan (num, name_Lgnah, hom_id) VALUES (1,'لجنة 1',1);"))
+        Th.ListBox1.SelectedValue = 1L
+        Assert.Empty(Click(Th.Button1))
+        Assert.Equal({"لجنة 1"}, Th.ListBox1.Items.Cast(Of DataRowView).Select(Function(r) r(1)))
     End Sub
 
     <Fact>
@@ -99,7 +126,12 @@ Public Class JobTests
     Public Sub CancelOneCommittee_FreesItsStudentsOfThisSchoolOnly()
         For Each Open In DistributionScreens
             Dim S As UserControl = Open(Start(Students & Assigned))
-            SelectRow(Find(S, "DataGridView1"), 1)
+            ' No row selected: nothing is cancelled.
+            Dim Grid_view As DataGridView = Find(S, "DataGridView1")
+            Grid_view.ClearSelection()
+            Assert.Equal({"تنبية مهم جدا  ", "تنبة "}, Click(Find(S, "Button2")))
+            Assert.Equal("1-1 2-1 5-2 6-2 13-9 | 1Yes 2Yes 3No 9Yes", State())
+            SelectRow(Grid_view, 1)
             Assert.Equal({"تنبية مهم جدا  "}, Click(Find(S, "Button2")))
             Assert.Equal("5-2 6-2 13-9 | 1No 2Yes 3No 9Yes", State())
             Assert.Equal({"2 لجنة 2 2"}, Grid(Find(S, "DataGridView1")))
@@ -114,13 +146,22 @@ Public Class JobTests
             Assert.Equal("13-9 | 1No 2No 3No 9Yes", State())
             Assert.Empty(Grid(Find(S, "DataGridView1")))
         Next
+        ' A committee marked done with no students and an empty grid: it is open again and listed.
+        Dim Eb = Screen(Of UserControl_Twzia_Eb)(Start(Students & "UPDATE Tab_ts_ligan SET Tmtwzia='Yes' WHERE num=1;"))
+        Assert.Equal({"تنبية مهم جدا  ", "تنبة "}, Click(Eb.Button4))
+        Assert.Equal({"لجنة 1", "لجنة 2", "لجنة 3"}, Eb.ListBox1.Items.Cast(Of DataRowView).Select(Function(r) r(1)))
     End Sub
 
     <Fact>
     Public Sub CommitteeSheet_ShowsTheCommitteesStudentsByNumberUnderItsName()
         For Each Open In DistributionScreens
             Dim S As UserControl = Open(Start(Students & Assigned))
-            SelectRow(Find(S, "DataGridView1"), 2)
+            ' No row selected: no preview.
+            Dim Grid_view As DataGridView = Find(S, "DataGridView1")
+            Grid_view.ClearSelection()
+            Assert.Empty(Click(Find(S, "Button3")))
+            Assert.Empty(Application.OpenForms.OfType(Of F_Print)())
+            SelectRow(Grid_view, 2)
             Assert.Empty(Click(Find(S, "Button3")))
             Assert.Equal({"Rep_Control_Kchf_Lgan.rdlc" & vbCrLf & "Name_Ljnah: لجنة 2", "فهد", "سعد"}, Preview(Of F_Print)("Stud_name"))
         Next
@@ -129,6 +170,8 @@ Public Class JobTests
     <Fact>
     Public Sub GradeSheet_ListsTheGradesClassesAndShowsTheChosenClass()
         Dim KshF = Screen(Of UserControl_kshF)(Start(Students))
+        ' The first grade's classes are listed as the screen opens.
+        Assert.Equal({"1", "2"}, KshF.ListBox2.Items.Cast(Of DataRowView).Select(Function(r) r(0)))
         KshF.ListBox1.SelectedValue = "الثاني"
         Assert.Equal({"1", "2", "3"}, KshF.ListBox2.Items.Cast(Of DataRowView).Select(Function(r) r(0)))
         KshF.ListBox2.SelectedValue = "1"
@@ -155,12 +198,22 @@ Public Class JobTests
         TSHiH.Comb_Student.SelectedValue = 2L
         Assert.Empty(Click(TSHiH.Button4))
         Assert.Equal({"محمد"}, Preview(Of F_Print_tshih)("Stud_name").Skip(1))
+        ' No template listed: the previews open nothing.
+        TSHiH = Screen(Of UserControl_TSHiH)(Start(Students & "DELETE FROM [tab-Report];"))
+        Assert.Empty(Click(TSHiH.Button1))
+        Assert.Empty(Click(TSHiH.Button2))
+        TSHiH.TabControl1.SelectedTab = TSHiH.TabPage2
+        Assert.Empty(Click(TSHiH.Button3))
+        TSHiH.TabControl1.SelectedTab = TSHiH.TabPage3
+        Assert.Empty(Click(TSHiH.Button4))
+        Assert.Empty(Application.OpenForms.OfType(Of F_Print_tshih)())
     End Sub
 
     <Fact>
     Public Sub CorrectionForms_OnTheCourseSystemTakeGradesAndSectionsFromMgrrat()
         Dim TSHiH = Screen(Of UserControl_TSHiH)(Start(Students & "INSERT INTO st_student_mgrrat VALUES ('أول ثانوي','أ'),('أول ثانوي','ب'),('ثاني ثانوي','ج');"))
         Assert.Equal({"أول ثانوي", "ثاني ثانوي"}, TSHiH.Comb_Saf.Items.Cast(Of DataRowView).Select(Function(r) r(0)))
+        Assert.Equal({"أ", "ب"}, TSHiH.Comb_Madh2.Items.Cast(Of DataRowView).Select(Function(r) r(0)))
         TSHiH.Comb_Saf.SelectedValue = "ثاني ثانوي"
         Assert.Equal({"ج"}, TSHiH.Comb_Madh2.Items.Cast(Of DataRowView).Select(Function(r) r(0)))
     End Sub
