@@ -80,7 +80,7 @@ Public Class UserControl_Twzia_M
             End If
             ' Caps the count at the students available: asking for 30 when 22 are unassigned
             ' assigns rows 0 to 21. A count of 0 or less assigns nobody.
-            For a As Integer = 0 To Math.Min(Add, dts.Rows.Count) - 1 Step +1
+            For a As Integer = 0 To Math.Min(Add, dts.Rows.Count) - 1
                 Dim Cmd As New OleDbCommand("UPDATE st_student SET st_student.stud_Lgnah = ?,TmTwzia = True WHERE ID_student=? AND hom_id= ?;", conn)
                 Cmd.Parameters.AddWithValue("@Lgnah", AlLgnah)
                 Cmd.Parameters.AddWithValue("@ID", dts.Rows(a)(0))
@@ -101,7 +101,7 @@ Public Class UserControl_Twzia_M
             ' The grid is emptied before refilling. If the query fails, its message is shown and
             ' the grid keeps its rows.
             DataGridView1.Rows.Clear()
-            For r As Integer = 0 To Dt_r.Rows.Count - 1 Step +1
+            For r As Integer = 0 To Dt_r.Rows.Count - 1
                 DataGridView1.Rows.Add()
                 DataGridView1.Item(0, r).Value = Dt_r.Rows(r).Item(0)
                 DataGridView1.Item(1, r).Value = Dt_r.Rows(r).Item(1)

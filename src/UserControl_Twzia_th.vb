@@ -20,8 +20,8 @@ Public Class UserControl_Twzia_th
 
     End Sub
     Sub CanclOne_LgAn() 'إلغاء لجنة محددة فقط
-        ' State 0 is ConnectionState.Closed. The connection is closed again after both updates.
-        If conn.State = 0 Then conn.Open()
+        ' The connection is closed again after both updates.
+        If conn.State = ConnectionState.Closed Then conn.Open()
         ' Clearing stud_Lgnah and setting TmTwzia False returns these students to the pool counted
         ' by CountRemaining. Only rows of the current hom_id are touched.
         Dim Coman As OleDbCommand = New OleDbCommand("UPDATE st_student SET st_student.stud_Lgnah =null,TmTwzia = False WHERE (((st_student.stud_Lgnah)=?) AND ((hom_id)= ?));", conn)
@@ -39,7 +39,7 @@ Public Class UserControl_Twzia_th
         conn.Close()
     End Sub
     Sub CanclALL_LgAn() 'إلغاء جميع اللجان
-        If conn.State = 0 Then conn.Open()
+        If conn.State = ConnectionState.Closed Then conn.Open()
         Dim Coman As OleDbCommand = New OleDbCommand("UPDATE st_student SET st_student.stud_Lgnah =null,TmTwzia = False  WHERE hom_id= ? ", conn)
         Coman.Parameters.AddWithValue("@hom_id", hom_id)
         Coman.ExecuteNonQuery()
@@ -198,7 +198,7 @@ Public Class UserControl_Twzia_th
         If TextBox3.Text <> "" Then Twzia_fornumber(ComboBox3.SelectedValue.ToString, st2, ListBox1.SelectedValue.ToString, CInt(TextBox33.Text))
         If TextBox44.Text <> "" Then Twzia_fornumber(ComboBox4.SelectedValue.ToString, st3, ListBox1.SelectedValue.ToString, CInt(TextBox4.Text))
         If CoutTable("SELECT st_student.ID_student FROM st_student WHERE st_student.stud_Lgnah=? AND st_student.hom_id=?;", ListBox1.SelectedValue, hom_id) > 0 Then
-            If conn.State = 0 Then conn.Open()
+            If conn.State = ConnectionState.Closed Then conn.Open()
             ' Marking the committee 'Yes' removes it from ListBox1 on the next Lod_LigaN, which lists
             ' only 'No' committees.
             Dim Coman1 As OleDbCommand = New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='Yes' WHERE num=? AND hom_id= ? ;", conn)
