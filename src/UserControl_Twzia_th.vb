@@ -9,8 +9,8 @@ Public Class UserControl_Twzia_th
         Rep_Dataset.Rows.Clear()
         Try
 
-            Dim dapt As New OleDbDataAdapter(strSql, connString)
-            dapt.Fill(Rep_Dataset)
+            Dim da As New OleDbDataAdapter(strSql, connString)
+            da.Fill(Rep_Dataset)
             Report_V = Nothing
             Report_V = Name_Report
             F_Print.Show()
@@ -24,41 +24,41 @@ Public Class UserControl_Twzia_th
         If conn.State = ConnectionState.Closed Then conn.Open()
         ' Clearing stud_Lgnah and setting TmTwzia False returns these students to the pool counted
         ' by CountRemaining. Only rows of the current hom_id are touched.
-        Dim Coman As OleDbCommand = New OleDbCommand("UPDATE st_student SET st_student.stud_Lgnah =null,TmTwzia = False WHERE (((st_student.stud_Lgnah)=?) AND ((hom_id)= ?));", conn)
+        Dim Cmd0 As OleDbCommand = New OleDbCommand("UPDATE st_student SET st_student.stud_Lgnah =null,TmTwzia = False WHERE (((st_student.stud_Lgnah)=?) AND ((hom_id)= ?));", conn)
         ' Column 0 is the hidden Num column, which Lod_LigaN_Add fills from stud_Lgnah. A row must
         ' be selected.
-        Coman.Parameters.AddWithValue("@stud_Lgnah", DataGridView1(0, DataGridView1.SelectedRows(0).Index).Value)
-        Coman.Parameters.AddWithValue("@hom_id", hom_id)
-        Coman.ExecuteNonQuery()
+        Cmd0.Parameters.AddWithValue("@stud_Lgnah", DataGridView1(0, DataGridView1.SelectedRows(0).Index).Value)
+        Cmd0.Parameters.AddWithValue("@hom_id", hom_id)
+        Cmd0.ExecuteNonQuery()
 
         ' Setting the committee back to 'No' lists it again in ListBox1.
-        Dim Coman1 As OleDbCommand = New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='No' WHERE num=? AND hom_id= ?;", conn)
-        Coman1.Parameters.AddWithValue("@num", DataGridView1(0, DataGridView1.SelectedRows(0).Index).Value)
-        Coman1.Parameters.AddWithValue("@hom_id", hom_id)
-        Coman1.ExecuteNonQuery()
+        Dim Cmd As OleDbCommand = New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='No' WHERE num=? AND hom_id= ?;", conn)
+        Cmd.Parameters.AddWithValue("@num", DataGridView1(0, DataGridView1.SelectedRows(0).Index).Value)
+        Cmd.Parameters.AddWithValue("@hom_id", hom_id)
+        Cmd.ExecuteNonQuery()
         conn.Close()
     End Sub
     Sub CanclALL_LgAn() 'إلغاء جميع اللجان
         If conn.State = ConnectionState.Closed Then conn.Open()
-        Dim Coman As OleDbCommand = New OleDbCommand("UPDATE st_student SET st_student.stud_Lgnah =null,TmTwzia = False  WHERE hom_id= ? ", conn)
-        Coman.Parameters.AddWithValue("@hom_id", hom_id)
-        Coman.ExecuteNonQuery()
+        Dim Cmd0 As OleDbCommand = New OleDbCommand("UPDATE st_student SET st_student.stud_Lgnah =null,TmTwzia = False  WHERE hom_id= ? ", conn)
+        Cmd0.Parameters.AddWithValue("@hom_id", hom_id)
+        Cmd0.ExecuteNonQuery()
 
-        Dim Coman1 As OleDbCommand = New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='No'  WHERE hom_id= ? ;", conn)
-        Coman1.Parameters.AddWithValue("@hom_id", hom_id)
-        Coman1.ExecuteNonQuery()
+        Dim Cmd As OleDbCommand = New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='No'  WHERE hom_id= ? ;", conn)
+        Cmd.Parameters.AddWithValue("@hom_id", hom_id)
+        Cmd.ExecuteNonQuery()
         conn.Close()
     End Sub
     Private Function CountRemaining(ByVal saf As String) As String
         Try
             ' Counts students of one grade that are neither assigned nor MsTBad. Any error yields
             ' "0", not a message.
-            Using dapt As New OleDbDataAdapter("SELECT st_student.ID_student, st_student.stud_SAF FROM st_student WHERE (((st_student.stud_SAF)=?) AND ((st_student.TmTwzia)=False) AND ((st_student.MsTBad)=False) AND ((hom_id)= ?));", connString)
-                dapt.SelectCommand.Parameters.AddWithValue("@stud_SAF", saf)
-                dapt.SelectCommand.Parameters.AddWithValue("@hom_id", hom_id)
-                Dim tab As New DataTable
-                dapt.Fill(tab)
-                Return tab.Rows.Count.ToString()
+            Using da As New OleDbDataAdapter("SELECT st_student.ID_student, st_student.stud_SAF FROM st_student WHERE (((st_student.stud_SAF)=?) AND ((st_student.TmTwzia)=False) AND ((st_student.MsTBad)=False) AND ((hom_id)= ?));", connString)
+                da.SelectCommand.Parameters.AddWithValue("@stud_SAF", saf)
+                da.SelectCommand.Parameters.AddWithValue("@hom_id", hom_id)
+                Dim dt As New DataTable
+                da.Fill(dt)
+                Return dt.Rows.Count.ToString()
             End Using
         Catch ex As Exception
             Return "0"
@@ -80,19 +80,19 @@ Public Class UserControl_Twzia_th
         
             ' The inner join lists only committees that hold at least one student of this hom_id.
             ' Column 2 is that student count.
-            Dim dapt As New OleDbDataAdapter("SELECT st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah, Count(st_student.ID_student) AS CountمنID_student FROM Tab_ts_ligan INNER JOIN st_student ON Tab_ts_ligan.num = st_student.stud_Lgnah  WHERE st_student.hom_id = " & hom_id & "  GROUP BY st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah;", connString)
-            Dim tab As New          DataTable
-            dapt.Fill(tab)
-            dapt.Dispose()
+            Dim da As New OleDbDataAdapter("SELECT st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah, Count(st_student.ID_student) AS CountمنID_student FROM Tab_ts_ligan INNER JOIN st_student ON Tab_ts_ligan.num = st_student.stud_Lgnah  WHERE st_student.hom_id = " & hom_id & "  GROUP BY st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah;", connString)
+            Dim dt As New DataTable
+            da.Fill(dt)
+            da.Dispose()
             DataGridView1.Rows.Clear()
 
-            For ii As Integer = 0 To tab.Rows.Count - 1
+            For ii As Integer = 0 To dt.Rows.Count - 1
 
                 DataGridView1.Rows.Add()
 
-                DataGridView1.Item(0, ii).Value = tab.Rows(ii).Item(0)
-                DataGridView1.Item(1, ii).Value = tab.Rows(ii).Item(1)
-                DataGridView1.Item(2, ii).Value = tab.Rows(ii).Item(2)
+                DataGridView1.Item(0, ii).Value = dt.Rows(ii).Item(0)
+                DataGridView1.Item(1, ii).Value = dt.Rows(ii).Item(1)
+                DataGridView1.Item(2, ii).Value = dt.Rows(ii).Item(2)
 
             Next
 
@@ -103,15 +103,15 @@ Public Class UserControl_Twzia_th
     End Sub
     Sub Lod_LigaN()
         Try
-            Dim STABLE0 As String = "SELECT Tab_ts_ligan.num, Tab_ts_ligan.name_Lgnah" _
+            Dim strSql As String = "SELECT Tab_ts_ligan.num, Tab_ts_ligan.name_Lgnah" _
                      & " FROM Tab_ts_ligan WHERE Tmtwzia='No' AND hom_id= " & hom_id & " ORDER BY Tab_ts_ligan.num;"
 
 
-            Dim dadapter As New OleDbDataAdapter(STABLE0, connString)
-            Dim ttable As New DataTable
-            dadapter.Fill(ttable)
-            dadapter.Dispose()
-            ListBox1.DataSource = ttable
+            Dim da As New OleDbDataAdapter(strSql, connString)
+            Dim dt As New DataTable
+            da.Fill(dt)
+            da.Dispose()
+            ListBox1.DataSource = dt
             ListBox1.DisplayMember = "name_Lgnah"
             ListBox1.ValueMember = "num"
 
@@ -127,33 +127,33 @@ Public Class UserControl_Twzia_th
         Try
 
       
-            Dim ITable As New DataTable
-            Dim ITable1 As New DataTable
-            Dim ITable2 As New DataTable
+            Dim dt As New DataTable
+            Dim dt0 As New DataTable
+            Dim dt1 As New DataTable
             ' Each combo gets its own DataTable. Binding two combos to one table would share a
             ' CurrencyManager, so changing one grade would change the others.
-            Dim dapter As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
-            Dim dapter1 As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
-            Dim dapter2 As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
+            Dim da As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
+            Dim da0 As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
+            Dim da1 As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
 
-            dapter.Fill(ITable)
-            dapter.Dispose()
-            dapter = Nothing
-            ComboBox2.DataSource = ITable
+            da.Fill(dt)
+            da.Dispose()
+            da = Nothing
+            ComboBox2.DataSource = dt
             ComboBox2.DisplayMember = "stud_SAF"
             ComboBox2.ValueMember = "stud_SAF"
 
-            dapter1.Fill(ITable1)
-            dapter1.Dispose()
-            dapter1 = Nothing
-            ComboBox3.DataSource = ITable1
+            da0.Fill(dt0)
+            da0.Dispose()
+            da0 = Nothing
+            ComboBox3.DataSource = dt0
             ComboBox3.DisplayMember = "stud_SAF"
             ComboBox3.ValueMember = "stud_SAF"
 
 
-            dapter2.Fill(ITable2)
-            dapter2.Dispose()
-            ComboBox4.DataSource = ITable2
+            da1.Fill(dt1)
+            da1.Dispose()
+            ComboBox4.DataSource = dt1
             ComboBox4.DisplayMember = "stud_SAF"
             ComboBox4.ValueMember = "stud_SAF"
 
@@ -201,10 +201,10 @@ Public Class UserControl_Twzia_th
             If conn.State = ConnectionState.Closed Then conn.Open()
             ' Marking the committee 'Yes' removes it from ListBox1 on the next Lod_LigaN, which lists
             ' only 'No' committees.
-            Dim Coman1 As OleDbCommand = New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='Yes' WHERE num=? AND hom_id= ? ;", conn)
-            Coman1.Parameters.AddWithValue("@num", ListBox1.SelectedValue)
-            Coman1.Parameters.AddWithValue("@hom_id", hom_id)
-            Coman1.ExecuteNonQuery()
+            Dim Cmd As OleDbCommand = New OleDbCommand("UPDATE Tab_ts_ligan SET Tmtwzia ='Yes' WHERE num=? AND hom_id= ? ;", conn)
+            Cmd.Parameters.AddWithValue("@num", ListBox1.SelectedValue)
+            Cmd.Parameters.AddWithValue("@hom_id", hom_id)
+            Cmd.ExecuteNonQuery()
             conn.Close()
         End If
         ' Refresh counts, assigned committees and open committees after the writes so all three
