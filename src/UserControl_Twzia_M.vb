@@ -92,20 +92,20 @@ Public Class UserControl_Twzia_M
     End Sub
     Sub Lod_LigaN_Add()
         Try
-            Dim Dt_r As New DataTable
+            Dim dt As New DataTable
             ' The inner join lists only committees with at least one student. Column 0 receives
             ' stud_Lgnah, the committee num, which the cancel and preview actions read back.
-            Dim Adp_r As New OleDbDataAdapter("SELECT st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah, Count(st_student.ID_student) AS CountمنID_student FROM Tab_ts_ligan INNER JOIN st_student ON Tab_ts_ligan.num = st_student.stud_Lgnah  WHERE st_student.hom_id = " & hom_id & "  GROUP BY st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah;", connString)
-            Adp_r.Fill(Dt_r)
-            Adp_r.Dispose()
+            Dim da As New OleDbDataAdapter("SELECT st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah, Count(st_student.ID_student) AS CountمنID_student FROM Tab_ts_ligan INNER JOIN st_student ON Tab_ts_ligan.num = st_student.stud_Lgnah  WHERE st_student.hom_id = " & hom_id & "  GROUP BY st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah;", connString)
+            da.Fill(dt)
+            da.Dispose()
             ' The grid is emptied before refilling. If the query fails, its message is shown and
             ' the grid keeps its rows.
             DataGridView1.Rows.Clear()
-            For r As Integer = 0 To Dt_r.Rows.Count - 1
+            For r As Integer = 0 To dt.Rows.Count - 1
                 DataGridView1.Rows.Add()
-                DataGridView1.Item(0, r).Value = Dt_r.Rows(r).Item(0)
-                DataGridView1.Item(1, r).Value = Dt_r.Rows(r).Item(1)
-                DataGridView1.Item(2, r).Value = Dt_r.Rows(r).Item(2)
+                DataGridView1.Item(0, r).Value = dt.Rows(r).Item(0)
+                DataGridView1.Item(1, r).Value = dt.Rows(r).Item(1)
+                DataGridView1.Item(2, r).Value = dt.Rows(r).Item(2)
             Next
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -113,13 +113,13 @@ Public Class UserControl_Twzia_M
     End Sub
     Sub Lod_LigaN()
         Try
-            Dim Dt_r As New DataTable
+            Dim dt As New DataTable
             ' Only committees marked 'No' are offered. Assigning marks one 'Yes', so it drops out
             ' of this list until it is cancelled.
-            Dim Adp_r As New OleDbDataAdapter("SELECT Tab_ts_ligan.num, Tab_ts_ligan.name_Lgnah FROM Tab_ts_ligan WHERE Tmtwzia='No' AND hom_id= " & hom_id & " ORDER BY Tab_ts_ligan.num;", connString)
-            Adp_r.Fill(Dt_r)
-            Adp_r.Dispose()
-            ListBox1.DataSource = Dt_r
+            Dim da As New OleDbDataAdapter("SELECT Tab_ts_ligan.num, Tab_ts_ligan.name_Lgnah FROM Tab_ts_ligan WHERE Tmtwzia='No' AND hom_id= " & hom_id & " ORDER BY Tab_ts_ligan.num;", connString)
+            da.Fill(dt)
+            da.Dispose()
+            ListBox1.DataSource = dt
             ListBox1.DisplayMember = "name_Lgnah"
             ListBox1.ValueMember = "num"
         Catch ex As Exception
@@ -129,30 +129,30 @@ Public Class UserControl_Twzia_M
     Sub Lod_SFoF()
         Try
             Dim dt As New DataTable
-            Dim dt_msd As New DataTable
-            Dim dt_EbT As New DataTable
+            Dim dt0 As New DataTable
+            Dim dt1 As New DataTable
             ' Each combo box gets its own DataTable. If they shared one source, they would share
             ' one binding position, and picking a grade in one box would change the other two.
-            Dim A As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
-            Dim B As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
-            Dim C As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
-            A.Fill(dt)
-            A.Dispose()
-            A = Nothing
+            Dim da As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
+            Dim da0 As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
+            Dim da1 As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
+            da.Fill(dt)
+            da.Dispose()
+            da = Nothing
             ComboBox2.DataSource = dt
             ComboBox2.DisplayMember = "stud_SAF"
             ComboBox2.ValueMember = "stud_SAF"
 
-            B.Fill(dt_msd)
-            B.Dispose()
-            B = Nothing
-            ComboBox3.DataSource = dt_msd
+            da0.Fill(dt0)
+            da0.Dispose()
+            da0 = Nothing
+            ComboBox3.DataSource = dt0
             ComboBox3.DisplayMember = "stud_SAF"
             ComboBox3.ValueMember = "stud_SAF"
 
-            C.Fill(dt_EbT)
-            C.Dispose()
-            ComboBox4.DataSource = dt_EbT
+            da1.Fill(dt1)
+            da1.Dispose()
+            ComboBox4.DataSource = dt1
             ComboBox4.DisplayMember = "stud_SAF"
             ComboBox4.ValueMember = "stud_SAF"
         Catch ex As Exception
@@ -187,9 +187,9 @@ Public Class UserControl_Twzia_M
         If Not TextBox3.Text = "" Then
             Count2 = TextBox3.Text
         End If
-        Dim Count4 As Integer
+        Dim Count3 As Integer
         If Not TextBox44.Text = "" Then
-            Count4 = TextBox44.Text
+            Count3 = TextBox44.Text
         End If
 
         If Not TextBox2.Text = "" Then
@@ -201,7 +201,7 @@ Public Class UserControl_Twzia_M
             Twzia_fornumber(ComboBox3.SelectedValue.ToString, Count2, ListBox1.SelectedValue.ToString, TextBox33.Text)
         End If
         If Not TextBox44.Text = "" Then
-            Twzia_fornumber(ComboBox4.SelectedValue.ToString, Count4, ListBox1.SelectedValue.ToString, TextBox4.Text)
+            Twzia_fornumber(ComboBox4.SelectedValue.ToString, Count3, ListBox1.SelectedValue.ToString, TextBox4.Text)
         End If
         ' The committee is marked 'Yes' only when it now holds students.
         If CoutTable("SELECT st_student.ID_student FROM st_student WHERE st_student.stud_Lgnah=? AND st_student.hom_id=?;", ListBox1.SelectedValue, hom_id) > 0 Then
