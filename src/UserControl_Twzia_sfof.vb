@@ -8,8 +8,8 @@ Public Class UserControl_Twzia_sfof
         F_Print.Close()
         Rep_Dataset.Rows.Clear()
         Try
-            Dim DataAdapter As New OleDb.OleDbDataAdapter(strSql, connString)
-            DataAdapter.Fill(Rep_Dataset)
+            Dim da As New OleDb.OleDbDataAdapter(strSql, connString)
+            da.Fill(Rep_Dataset)
             Report_V = Nothing
             Report_V = Name_Report
             F_Print.Show()
@@ -23,14 +23,14 @@ Public Class UserControl_Twzia_sfof
         ' OLE DB binds each "?" by position, not by name, so parameters must be added in
         ' placeholder order.
         Dim SqlText0 As String = "UPDATE st_student SET st_student.stud_Lgnah =null,TmTwzia = False " & "WHERE hom_id= ? "
-        Dim CmdTextBox0 As New OleDb.OleDbCommand(SqlText0, conn)
-        CmdTextBox0.Parameters.AddWithValue("@hom_id", hom_id)
-        CmdTextBox0.ExecuteNonQuery()
+        Dim Cmd0 As New OleDb.OleDbCommand(SqlText0, conn)
+        Cmd0.Parameters.AddWithValue("@hom_id", hom_id)
+        Cmd0.ExecuteNonQuery()
 
         Dim SqlText As String = "UPDATE Tab_ts_ligan SET Tmtwzia ='No' " & "WHERE hom_id= ? ;"
-        Dim CmdTextBox As New OleDb.OleDbCommand(SqlText, conn)
-        CmdTextBox.Parameters.AddWithValue("@hom_id", hom_id)
-        CmdTextBox.ExecuteNonQuery()
+        Dim Cmd As New OleDb.OleDbCommand(SqlText, conn)
+        Cmd.Parameters.AddWithValue("@hom_id", hom_id)
+        Cmd.ExecuteNonQuery()
         conn.Close()
     End Sub
     ''' <summary>
@@ -38,22 +38,22 @@ Public Class UserControl_Twzia_sfof
     ''' </summary>
     Sub Lod_LigaN_Add()
         Try
-            Dim dataTable As New DataTable
+            Dim dt As New DataTable
             ' The inner join lists only committees with at least one student of this hom_id.
             ' Columns are read by position: 0 is the committee number, 1 the name, 2 the student
             ' count.
-            Dim Adapter As New OleDb.OleDbDataAdapter("SELECT st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah, Count(st_student.ID_student) AS CountمنID_student FROM Tab_ts_ligan INNER JOIN st_student ON Tab_ts_ligan.num = st_student.stud_Lgnah WHERE st_student.hom_id= ? GROUP BY st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah;", connString)
-            Adapter.SelectCommand.Parameters.AddWithValue("@hom_id", hom_id)
-            Adapter.Fill(dataTable)
-            Adapter.Dispose()
+            Dim da As New OleDb.OleDbDataAdapter("SELECT st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah, Count(st_student.ID_student) AS CountمنID_student FROM Tab_ts_ligan INNER JOIN st_student ON Tab_ts_ligan.num = st_student.stud_Lgnah WHERE st_student.hom_id= ? GROUP BY st_student.stud_Lgnah,Tab_ts_ligan.name_Lgnah;", connString)
+            da.SelectCommand.Parameters.AddWithValue("@hom_id", hom_id)
+            da.Fill(dt)
+            da.Dispose()
             ' The grid is cleared first so grid row i matches table row i.
             Me.DataGridView1.Rows.Clear()
 
-            For i As Integer = 0 To dataTable.Rows.Count - 1
+            For i As Integer = 0 To dt.Rows.Count - 1
                 DataGridView1.Rows.Add()
-                DataGridView1.Item(0, i).Value = dataTable.Rows(i).Item(0)
-                DataGridView1.Item(1, i).Value = dataTable.Rows(i).Item(1)
-                DataGridView1.Item(2, i).Value = dataTable.Rows(i).Item(2)
+                DataGridView1.Item(0, i).Value = dt.Rows(i).Item(0)
+                DataGridView1.Item(1, i).Value = dt.Rows(i).Item(1)
+                DataGridView1.Item(2, i).Value = dt.Rows(i).Item(2)
             Next
 
         Catch ex As Exception
@@ -64,14 +64,14 @@ Public Class UserControl_Twzia_sfof
     Sub Lod_SFoF()
 
         Try
-            Dim DataT_Maws As New DataTable
+            Dim dt As New DataTable
             ' The grades come from the students of this hom_id, so a grade with no students never
             ' appears.
-            Dim DataAdapter_Maws As New OleDb.OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= ? ORDER BY st_student.stud_SAF;", connString)
-            DataAdapter_Maws.SelectCommand.Parameters.AddWithValue("@hom_id", hom_id)
-            DataAdapter_Maws.Fill(DataT_Maws)
-            DataAdapter_Maws.Dispose()
-            Me.Comb_SAF.DataSource = DataT_Maws
+            Dim da As New OleDb.OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= ? ORDER BY st_student.stud_SAF;", connString)
+            da.SelectCommand.Parameters.AddWithValue("@hom_id", hom_id)
+            da.Fill(dt)
+            da.Dispose()
+            Me.Comb_SAF.DataSource = dt
             Me.Comb_SAF.DisplayMember = "stud_SAF"
             Me.Comb_SAF.ValueMember = "stud_SAF"
         Catch ex As Exception
@@ -101,21 +101,21 @@ Public Class UserControl_Twzia_sfof
                 If conn.State = ConnectionState.Closed Then conn.Open()
 
                 Dim SqlText0 As String = "UPDATE st_student SET st_student.stud_Lgnah =null,TmTwzia = False WHERE (((st_student.stud_Lgnah)= ? ) AND ((hom_id)= ? ));"
-                Dim CmdTextBox0 As New OleDb.OleDbCommand(SqlText0, conn)
+                Dim Cmd0 As New OleDb.OleDbCommand(SqlText0, conn)
                 ' Parameter order must match the placeholders: committee number from the hidden
                 ' Num column first, then hom_id.
-                CmdTextBox0.Parameters.AddWithValue("@stud_Lgnah", Me.DataGridView1.Item(0, DataGridView1.SelectedRows(0).Index).Value)
-                CmdTextBox0.Parameters.AddWithValue("@hom_id", hom_id)
-                CmdTextBox0.ExecuteNonQuery()
+                Cmd0.Parameters.AddWithValue("@stud_Lgnah", Me.DataGridView1.Item(0, DataGridView1.SelectedRows(0).Index).Value)
+                Cmd0.Parameters.AddWithValue("@hom_id", hom_id)
+                Cmd0.ExecuteNonQuery()
 
 
                 ' Students are released first, then the committee itself is marked 'No' for this
                 ' hom_id.
                 Dim SqlText As String = "UPDATE Tab_ts_ligan SET Tmtwzia ='No' WHERE num= ? AND hom_id= ? ;"
-                Dim CmdTextBox As New OleDb.OleDbCommand(SqlText, conn)
-                CmdTextBox.Parameters.AddWithValue("@num", Me.DataGridView1.Item(0, DataGridView1.SelectedRows(0).Index).Value)
-                CmdTextBox.Parameters.AddWithValue("@hom_id", hom_id)
-                CmdTextBox.ExecuteNonQuery()
+                Dim Cmd As New OleDb.OleDbCommand(SqlText, conn)
+                Cmd.Parameters.AddWithValue("@num", Me.DataGridView1.Item(0, DataGridView1.SelectedRows(0).Index).Value)
+                Cmd.Parameters.AddWithValue("@hom_id", hom_id)
+                Cmd.ExecuteNonQuery()
 
                 conn.Close()
                 Lod_LigaN_Add()
