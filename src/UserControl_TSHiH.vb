@@ -11,13 +11,13 @@ Public Class UserControl_TSHiH
         ' different runs apart. The columns are kept.
         Rep_Dataset.Rows.Clear() ' حذف البيانات القديمة
         Try
-            Dim dadpt As New OleDbDataAdapter(strSql, connString)
+            Dim da As New OleDbDataAdapter(strSql, connString)
             For Each paramValue As Object In Values
                 ' OLE DB binds "?" by position, not by name. Values must follow the order of the
                 ' "?" marks in strSql.
-                dadpt.SelectCommand.Parameters.AddWithValue("?", paramValue)
+                da.SelectCommand.Parameters.AddWithValue("?", paramValue)
             Next
-            dadpt.Fill(Rep_Dataset) ' Fill the same DataTable
+            da.Fill(Rep_Dataset) ' Fill the same DataTable
             Report_V = Nothing
             Report_V = Name_Report
             F_Print_tshih.Show()
@@ -41,7 +41,7 @@ Public Class UserControl_TSHiH
             MessageBox.Show(ex.Message)
         End Try
     End Sub
-    Sub Lod_stduent()
+    Sub Lod_student()
         Try
             Dim da As Data.OleDb.OleDbDataAdapter
             Dim dt As New DataTable
@@ -149,7 +149,7 @@ Public Class UserControl_TSHiH
         TabPage2.Text = "حسب الصف"
         Label6.Text = "الصف"
         Lod_LigaN_Add()
-        Lod_stduent()
+        Lod_student()
         Lod_SAF()
         Lod_form_TsHih()
     End Sub
@@ -184,7 +184,7 @@ Public Class UserControl_TSHiH
     End Sub
 
     Private Sub Comb_Lajnh_stud_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Comb_Lajnh_stud.SelectedIndexChanged
-        Lod_stduent()
+        Lod_student()
     End Sub
 
     Private Sub Comb_Saf_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Comb_Saf.SelectedIndexChanged

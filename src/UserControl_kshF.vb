@@ -15,8 +15,8 @@ Public Class UserControl_kshF
         Try
             F_Print.Close()
 
-            Dim SqlCmmad As New OleDb.OleDbDataAdapter(strSql, connString)
-            SqlCmmad.Fill(Rep_Dataset)
+            Dim da As New OleDb.OleDbDataAdapter(strSql, connString)
+            da.Fill(Rep_Dataset)
             Report_V = Nothing
             ' Set before Show so the new report name is in place when the form opens.
             Report_V = Name_Report
@@ -27,15 +27,15 @@ Public Class UserControl_kshF
     End Sub ' طباعة
     Sub Lod_shoab()
         Try
-            Dim sad_ As New DataTable
+            Dim dt As New DataTable
             ' OLE DB binds "?" placeholders by position, so the "@SAF" name is ignored. If no
             ' grade is selected, SelectedValue.ToString throws, and the empty Catch leaves the
             ' section list unchanged.
-            Dim dag As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_FSL FROM st_student WHERE (((st_student.stud_SAF)=?) AND ((hom_id)=" & hom_id & "));", connString)
-            dag.SelectCommand.Parameters.AddWithValue("@SAF", ListBox1.SelectedValue.ToString)
-            dag.Fill(sad_)
-            dag.Dispose()
-            ListBox2.DataSource = sad_
+            Dim da As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_FSL FROM st_student WHERE (((st_student.stud_SAF)=?) AND ((hom_id)=" & hom_id & "));", connString)
+            da.SelectCommand.Parameters.AddWithValue("@SAF", ListBox1.SelectedValue.ToString)
+            da.Fill(dt)
+            da.Dispose()
+            ListBox2.DataSource = dt
             ListBox2.DisplayMember = "stud_FSL"
             ListBox2.ValueMember = "stud_FSL"
         Catch ex As Exception
@@ -43,13 +43,13 @@ Public Class UserControl_kshF
     End Sub
     Sub Lod_SAF()
         Try
-            Dim sad_ As New DataTable
-            Dim dag As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id = " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
-            dag.Fill(sad_)
-            dag.Dispose()
+            Dim dt As New DataTable
+            Dim da As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id = " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
+            da.Fill(dt)
+            da.Dispose()
             ListBox1.DisplayMember = "stud_SAF"
             ListBox1.ValueMember = "stud_SAF"
-            ListBox1.DataSource = sad_
+            ListBox1.DataSource = dt
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -69,8 +69,8 @@ Public Class UserControl_kshF
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Quotes are doubled so a name with an apostrophe stays inside its literal.
-        Dim ND As String = "SELECT * FROM st_student WHERE stud_SAF='" & ListBox1.Text.Replace("'", "''") & "' AND stud_FSL='" & ListBox2.Text.Replace("'", "''") & "' AND hom_id = " & hom_id & "  ORDER BY st_student.Stud_name;"
+        Dim strSql As String = "SELECT * FROM st_student WHERE stud_SAF='" & ListBox1.Text.Replace("'", "''") & "' AND stud_FSL='" & ListBox2.Text.Replace("'", "''") & "' AND hom_id = " & hom_id & "  ORDER BY st_student.Stud_name;"
 
-        MyPrintReport(ND, "Rep_Kchf_DrgaT.rdlc")
+        MyPrintReport(strSql, "Rep_Kchf_DrgaT.rdlc")
     End Sub
 End Class
