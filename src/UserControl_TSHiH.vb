@@ -18,7 +18,6 @@ Public Class UserControl_TSHiH
                 da.SelectCommand.Parameters.AddWithValue("?", paramValue)
             Next
             da.Fill(Rep_Dataset) ' Fill the same DataTable
-            Report_V = Nothing
             Report_V = Name_Report
             F_Print_tshih.Show()
         Catch ex As Exception

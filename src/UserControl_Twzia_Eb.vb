@@ -16,7 +16,6 @@ Public Class UserControl_Twzia_Eb
         Try
             Dim da As New OleDbDataAdapter(strSql, connString)
             da.Fill(Rep_Dataset)
-            Report_V = Nothing
             Report_V = Name_Report
             F_Print.Show()
         Catch ex As Exception
@@ -160,21 +159,18 @@ Public Class UserControl_Twzia_Eb
 
             da.Fill(dt)
             da.Dispose()
-            da = Nothing
             ComboBox2.DataSource = dt
             ComboBox2.DisplayMember = "stud_SAF"
             ComboBox2.ValueMember = "stud_SAF"
 
             da0.Fill(dt0)
             da0.Dispose()
-            da0 = Nothing
             ComboBox3.DataSource = dt0
             ComboBox3.DisplayMember = "stud_SAF"
             ComboBox3.ValueMember = "stud_SAF"
 
             da1.Fill(dt1)
             da1.Dispose()
-            da1 = Nothing
             ComboBox4.DataSource = dt1
             ComboBox4.DisplayMember = "stud_SAF"
             ComboBox4.ValueMember = "stud_SAF"

@@ -8,7 +8,6 @@ Public Class UserControl_Twzia_M
         Try
             Dim adp As New OleDbDataAdapter(strSql, connString)
             adp.Fill(Rep_Dataset)
-            Report_V = Nothing
             Report_V = Name_Report
             F_Print.Show() 'عرض المودل ليفمن الرابورت
         Catch ex As Exception
@@ -138,14 +137,12 @@ Public Class UserControl_Twzia_M
             Dim da1 As New OleDbDataAdapter("SELECT DISTINCT st_student.stud_SAF FROM st_student WHERE hom_id= " & hom_id & " ORDER BY st_student.stud_SAF;", connString)
             da.Fill(dt)
             da.Dispose()
-            da = Nothing
             ComboBox2.DataSource = dt
             ComboBox2.DisplayMember = "stud_SAF"
             ComboBox2.ValueMember = "stud_SAF"
 
             da0.Fill(dt0)
             da0.Dispose()
-            da0 = Nothing
             ComboBox3.DataSource = dt0
             ComboBox3.DisplayMember = "stud_SAF"
             ComboBox3.ValueMember = "stud_SAF"

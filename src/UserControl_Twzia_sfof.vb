@@ -10,7 +10,6 @@ Public Class UserControl_Twzia_sfof
         Try
             Dim da As New OleDb.OleDbDataAdapter(strSql, connString)
             da.Fill(Rep_Dataset)
-            Report_V = Nothing
             Report_V = Name_Report
             F_Print.Show()
         Catch ex As Exception
@@ -92,10 +91,7 @@ Public Class UserControl_Twzia_sfof
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim result As MsgBoxResult
-
-        result = MsgBox("عفوا هل تريد حذف  اللجنة المسجله " & " لا يمكن التراجع ", MsgBoxStyle.YesNo, "تنبية مهم جدا  ")
-        If (result = MsgBoxResult.Yes) Then
+        If MsgBox("عفوا هل تريد حذف  اللجنة المسجله  لا يمكن التراجع ", MsgBoxStyle.YesNo, "تنبية مهم جدا  ") = MsgBoxResult.Yes Then
 
             If Not (Me.DataGridView1.SelectedRows.Count = 0) Then
                 If conn.State = ConnectionState.Closed Then conn.Open()
@@ -135,10 +131,7 @@ Public Class UserControl_Twzia_sfof
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim result As MsgBoxResult
-
-        result = MsgBox("عفوا هل تريد حذف جميع اللجان المسجله " & " لا يمكن التراجع ", MsgBoxStyle.YesNo, "تنبية مهم جدا  ")
-        If (result = MsgBoxResult.Yes) Then
+        If MsgBox("عفوا هل تريد حذف جميع اللجان المسجله  لا يمكن التراجع ", MsgBoxStyle.YesNo, "تنبية مهم جدا  ") = MsgBoxResult.Yes Then
 
             CanclALL_LgAn()
             If Not (Me.DataGridView1.RowCount = 0) Then

@@ -11,7 +11,6 @@ Public Class UserControl_Twzia_th
 
             Dim da As New OleDbDataAdapter(strSql, connString)
             da.Fill(Rep_Dataset)
-            Report_V = Nothing
             Report_V = Name_Report
             F_Print.Show()
         Catch ex As Exception
@@ -138,14 +137,12 @@ Public Class UserControl_Twzia_th
 
             da.Fill(dt)
             da.Dispose()
-            da = Nothing
             ComboBox2.DataSource = dt
             ComboBox2.DisplayMember = "stud_SAF"
             ComboBox2.ValueMember = "stud_SAF"
 
             da0.Fill(dt0)
             da0.Dispose()
-            da0 = Nothing
             ComboBox3.DataSource = dt0
             ComboBox3.DisplayMember = "stud_SAF"
             ComboBox3.ValueMember = "stud_SAF"

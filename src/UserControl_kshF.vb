@@ -17,7 +17,6 @@ Public Class UserControl_kshF
 
             Dim da As New OleDb.OleDbDataAdapter(strSql, connString)
             da.Fill(Rep_Dataset)
-            Report_V = Nothing
             ' Set before Show so the new report name is in place when the form opens.
             Report_V = Name_Report
             F_Print.Show()
