@@ -3,10 +3,8 @@ Imports DevExpress.Utils
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraEditors
 Imports System.Data
-Imports System.Data.DataTable
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
-Imports System.Object
 Imports Microsoft.Reporting.WinForms
 Public Class UserControl_kshF
     Sub MyPrintReport(strSql As String, Name_Report As String) ' طباعة
