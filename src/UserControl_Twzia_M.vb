@@ -6,8 +6,8 @@ Public Class UserControl_Twzia_M
         F_Print.Close()
         Rep_Dataset.Rows.Clear()
         Try
-            Dim adp As New OleDbDataAdapter(strSql, connString)
-            adp.Fill(Rep_Dataset)
+            Dim da As New OleDbDataAdapter(strSql, connString)
+            da.Fill(Rep_Dataset)
             Report_V = Name_Report
             F_Print.Show() 'عرض المودل ليفمن الرابورت
         Catch ex As Exception
